@@ -1,0 +1,177 @@
+Imports System.ComponentModel
+Imports System.IO
+Imports System.Text
+
+Public Class FrmCProfile
+
+    ' Form_Shown
+
+    Private Sub FrmCProfile_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+
+        ' The fields are cleared each time the dialog is shown, so a reused form does not keep the
+        ' previous name or description.
+        TxtProfileName.Text = String.Empty
+        TxtProfileDescription.Text = String.Empty
+
+        ' fade in the dialog box
+        Opacity = 1
+        TxtProfileName.Focus()
+
+    End Sub
+
+    ''' <summary>
+    ''' This fires for F1 even when a text box has focus, because KeyPreview is True. Handled stops
+    ''' the key reaching that control.
+    ''' </summary>
+    Private Sub FrmCProfile_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+        ' handle context sensetive Help
+        If e.KeyCode = Keys.F1 Then
+            Help.ShowHelp(Me, Application.StartupPath & "\help.url", HelpNavigator.Topic, "Services Profiles.htm")
+            e.Handled = True
+        End If
+    End Sub
+
+    Private Sub FrmCProfile_HelpButtonClicked(sender As Object, e As CancelEventArgs) Handles Me.HelpButtonClicked
+        ' handle context sensetive Help
+        If File.Exists(Application.StartupPath & "\help.url") = True Then
+            Help.ShowHelp(Me, Application.StartupPath & "\help.url", HelpNavigator.Topic, "Services Profiles.htm")
+        Else
+            MessageBox.Show("This is a Free version of WinTweaks by Northwind Software, please visit: www.servicetuner.example for Help and Info.", My.Application.Info.Description, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, 0, False)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Hides the dialog before the main form opens the profile manager. Opacity goes back to 1 in
+    ''' Shown, so this only lasts until the dialog is next shown.
+    ''' </summary>
+    Private Sub LnkProfilesMngr_LinkClicked(sender As Object, e As EventArgs) Handles LnkProfilesMngr.LinkClicked
+
+        ' fade out the dialog box
+        Opacity = 0
+
+        FrmMain.LnkProfiles.PerformClick()
+        ' Closes the dialog as cancelled, so no profile file is written on this path.
+        DialogResult = DialogResult.Cancel
+
+    End Sub
+
+    ''' <summary>
+    ''' Writes the profile only when validation passes, otherwise the dialog stays open for
+    ''' correction. A name such as "Gaming" becomes ProfilesDir &amp; "Gaming.wsp".
+    ''' </summary>
+    Private Sub BtnOK_Click(sender As Object, e As EventArgs) Handles BtnOK.Click
+
+        Dim ProfilePath As String
+        Dim Profile As String
+
+        ' validate file input
+        If IsFileValidated(TxtProfileName, TxtProfileDescription, 1) = True Then
+
+            ' set dir
+            ProfilePath = (Common.ProfilesDir & TxtProfileName.Text & ".wsp")
+
+            ' create and open a new profile file for writing (default output encoding)
+            Dim profileStream As New StreamWriter(ProfilePath, False, Encoding.Default)
+            ' The line order is the file layout: a "2.0!" header, the description, the creation
+            ' time, then one line per service in the fixed order below. Adding, removing or
+            ' reordering lines changes the format of every .wsp file written from here. The writer
+            ' opened above overwrites any existing profile of the same name and uses the system
+            ' ANSI code page.
+            With profileStream
+
+                ' write data to file (with header and creation time)
+                .WriteLine("2.0!")
+                .WriteLine(TxtProfileDescription.Text & "!")
+                ' The time is formatted with the current culture, so its text depends on the
+                ' machine's regional settings.
+                .WriteLine(My.Computer.Clock.LocalTime.ToString & "!")
+
+                ' write services config to file
+                Profile = FrmManual.CreateProfile(FrmManual.CboThemes)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboWinAero)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboMediaCntr)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboMediaShare)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboWinSearch)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboCompatibility)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboDiagnostics)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboPrinter)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboScanner)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboTabletPC)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboSystemEvent)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboSecondLogon)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboErrReport)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboDefrag)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboBlueTooth)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboDiskSpot)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboHyperV)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboSecCntr)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboWinUpdate)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboWinDefender)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboWinFirewall)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboWinBackup)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboRmtReg)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboIPSec)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboDHCP)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboDNS)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboWorkstation)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboComputerBrowser)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboFunctionDiscovery)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboServer)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboNetBIOSHelper)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboTerminal)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboUPnP)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboOfflineFiles)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboIPv6)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboWebClient)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboWinTime)
+                .WriteLine(Profile)
+                Profile = FrmManual.CreateProfile(FrmManual.CboWirelessNet)
+                .WriteLine(Profile)
+
+                .Close()
+
+            End With
+
+            ' The dialog closes with OK only after the file has been written and closed.
+            DialogResult = DialogResult.OK
+
+        End If
+    End Sub
+
+End Class
