@@ -120,7 +120,7 @@ Module Common
     End Sub
 
     'Change the startup mode based on the SrvcSetting in plain text format.
-    Private Sub Apply_ProfileSetting(ByVal SrvcName As String, ByVal SrvcSetting As String)
+    Friend Sub Apply_ProfileSetting(ByVal SrvcName As String, ByVal SrvcSetting As String)
 
         'First check if the current service that wants to set, can be paused or not, even it may stop with an error, its ok to reach!
         Try
@@ -218,6 +218,57 @@ Module Common
            My.Settings.WinBackup <> 2 Then Return False
 
         Return True
+
+    End Function
+
+    'The services that each User Profile answer decides, named by the questions' own words. A Yes (1) wants
+    'them Automatic, a No (2) wants them Disabled.
+    Private ReadOnly ProfileServices As String()() = { _
+        New String() {"Printer", "Spooler"}, _
+        New String() {"Scanner", "stisvc"}, _
+        New String() {"TabletPC", "TabletInputService"}, _
+        New String() {"WinBackup", "SDRSVC"}, _
+        New String() {"WinDefender", "WinDefend"}, _
+        New String() {"WinFirewall", "MpsSvc"}, _
+        New String() {"WirelessNet", "Wlansvc"}, _
+        New String() {"Network", "LanmanServer", "Browser", "FDResPub"}, _
+        New String() {"Internet", "Dhcp", "Dnscache"}, _
+        New String() {"WinAero", "UxSms"}, _
+        New String() {"WinUpdate", "wuauserv"}, _
+        New String() {"MediaCntr", "ehstart"}, _
+        New String() {"Compatibility", "PcaSvc"}}
+
+    'List each installed service of the User Profile as its name, its startup now and the startup wanted.
+    Friend Function Get_ProfileDiagnostics() As List(Of String())
+
+        Dim Rows As New List(Of String())
+        For Each Answer As String() In ProfileServices
+            Dim Wanted As String = If(CInt(My.Settings.Item(Answer(0))) = 1, "Automatic", "Disabled")
+            For i As Integer = 1 To Answer.Length - 1
+                ' A missing service reads 0, and a driver 0 or 1, so only 2 to 4 are listed.
+                If WinTweaks.Common.Get_SrvcStartup(Answer(i)) >= 2 AndAlso WinTweaks.Common.Get_SrvcStartup(Answer(i)) <= 4 Then
+                    Rows.Add(New String() {Answer(i), FrmSrvcMngr.Get_StartupStr(Answer(i)), Wanted})
+                End If
+            Next
+        Next
+        Return Rows
+
+    End Function
+
+    'Rate the diagnostics: Good when all services match, Poor for one or two mismatches, Critical for more.
+    Friend Function Get_DiagnosticsResult(ByVal Rows As List(Of String()), ByRef ResultImage As Bitmap) As String
+
+        Dim Mismatches As Integer = Rows.Where(Function(Srvc) Srvc(1) <> Srvc(2)).Count
+        If Mismatches = 0 Then
+            ResultImage = My.Resources.Perform_Good
+            Return "Good"
+        ElseIf Mismatches <= 2 Then
+            ResultImage = My.Resources.Perform_Poor
+            Return "Poor"
+        Else
+            ResultImage = My.Resources.Perform_Critical
+            Return "Critical"
+        End If
 
     End Function
 

@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class FrmMain
     Inherits System.Windows.Forms.Form
 
@@ -1092,4 +1093,61 @@ Partial Class FrmMain
         Me.PerformLayout()
 
     End Sub
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents HdrMain As ComponentFactory.Krypton.Toolkit.KryptonHeader
+    Friend WithEvents MDICntrl As SmartPCUtilities.Components.MdiClientController
+    Friend WithEvents KMngr As ComponentFactory.Krypton.Toolkit.KryptonManager
+    Friend WithEvents BWSysUsg As System.ComponentModel.BackgroundWorker
+    Friend WithEvents BtnHelp As ComponentFactory.Krypton.Toolkit.ButtonSpecAny
+    Friend WithEvents TmrTips As System.Windows.Forms.Timer
+    Friend WithEvents MnuFunctions As ComponentFactory.Krypton.Toolkit.KryptonContextMenu
+    Friend WithEvents ItmCollection As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItems
+    Friend WithEvents ItmSupport As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents ItmAbout As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents ItmOptions As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents ItmSnapshots As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents ItmWebUpdate As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents BWProfiles As System.ComponentModel.BackgroundWorker
+    Friend WithEvents BWDiagnostics As System.ComponentModel.BackgroundWorker
+    Friend WithEvents ItmUserProfile As ComponentFactory.Krypton.Toolkit.KryptonContextMenuItem
+    Friend WithEvents PnlHome As System.Windows.Forms.Panel
+    Friend WithEvents BoxHdr As ComponentFactory.Krypton.Toolkit.KryptonGroup
+    Friend WithEvents BtnFunctions As ComponentFactory.Krypton.Toolkit.KryptonDropButton
+    Friend WithEvents LblCPUInfo As System.Windows.Forms.Label
+    Friend WithEvents LblWinInfo As System.Windows.Forms.Label
+    Friend WithEvents LblMemInfo As System.Windows.Forms.Label
+    Friend WithEvents BoxStatus As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents BtnColStatus As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents TrkDrvUsg As Tracker.Tracker
+    Friend WithEvents TrkCPUUsg As Tracker.Tracker
+    Friend WithEvents LblDrvUsg As System.Windows.Forms.Label
+    Friend WithEvents LblCPUUsg As System.Windows.Forms.Label
+    Friend WithEvents LblMemUsg As System.Windows.Forms.Label
+    Friend WithEvents TrkMemUsg As Tracker.Tracker
+    Friend WithEvents BoxSettings As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents BtnColSettings As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents LblStatus_AutoUpdate As System.Windows.Forms.Label
+    Friend WithEvents LblStatus_Snapshots As System.Windows.Forms.Label
+    Friend WithEvents LblHdrAutoUpdate As System.Windows.Forms.Label
+    Friend WithEvents LblHdrSnapshots As System.Windows.Forms.Label
+    Friend WithEvents LblHdrGameMode As System.Windows.Forms.Label
+    Friend WithEvents LblHdrDiagnostics As System.Windows.Forms.Label
+    Friend WithEvents LblStatus_GameMode As System.Windows.Forms.Label
+    Friend WithEvents LblStatus_Diagnostics As System.Windows.Forms.Label
+    Friend WithEvents BtnAutoUpdate As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents BtnSnapshots As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents BtnGameMode As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents BtnDiagnostics As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents BoxTips As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents BtnTipPrev As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents BtnTipNext As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents BtnColTips As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents PicTip As System.Windows.Forms.PictureBox
+    Friend WithEvents LblTip As ComponentFactory.Krypton.Toolkit.KryptonWrapLabel
+    Friend WithEvents BoxSide As ComponentFactory.Krypton.Toolkit.KryptonGroup
+    Friend WithEvents LnkHome As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents LnkRescueCntr As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents LnkManager As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents LnkProfiles As ComponentFactory.Krypton.Toolkit.KryptonButton
 End Class

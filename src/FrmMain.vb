@@ -20,7 +20,23 @@ Partial Public Class FrmMain
     Friend WithEvents BtnFacebook As ComponentFactory.Krypton.Toolkit.ButtonSpecAny
     Friend WithEvents PnlSide2 As System.Windows.Forms.Panel
 
-    Private Sub FrmMain_Load(sender As Object, e As EventArgs)
+    ' The size a child window leaves for the side bar and header, and the heights of the home boxes' panels, as
+    ' measured in FrmMain_Shown.
+    Private ChildWidth, ChildHeight As Integer
+    Private PnlStatusHeight, PnlSettingsHeight, PnlTipsHeight As Integer
+    Private _TipIndex As Integer
+    Private ReadOnly UpdatesCheck_Thread As New Thread(AddressOf Check_Updates) With {.IsBackground = True}
+    Private ReadOnly ProgramTips() As String = { _
+        "Services Diagnostics compares your Windows services with your User Profile and shows how many of them need a change.", _
+        "Automatic TuneUp sets the services of your User Profile for you in one click, after an automatic backup.", _
+        "Manual TuneUp lets you choose the startup of each service yourself. Unlock it to change the critical services too.", _
+        "Gaming Mode stops the services that your games do not need, and one more click starts them again.", _
+        "Create a Services Profile from your Manual TuneUp choices, and apply it again here or on another computer.", _
+        "The Services Manager starts, stops, pauses, adds and deletes Windows services, and exports their list to HTML.", _
+        "Create a Services Backup from Menu Settings before you change many services at once.", _
+        "Program Options set how long automatic backups are kept and which search engine looks up a service."}
+
+    Private Sub FrmMain_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
             ' Item(0) throws when no switch is given, and the empty Catch then falls through to
             ' normal startup. Only the first argument is read, and it is matched
@@ -100,7 +116,7 @@ Partial Public Class FrmMain
         Get_GeneralStatus()
     End Sub
 
-    Private Sub FrmMain_Shown(sender As Object, e As EventArgs)
+    Private Sub FrmMain_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         'Normal Startup
         ChildWidth = Me.Width - PnlHome.Width
         ChildHeight = Me.Height - PnlHome.Height
@@ -130,21 +146,21 @@ Partial Public Class FrmMain
         Set_ProgramTip()
     End Sub
 
-    Private Sub FrmMain_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub FrmMain_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F1 Then
             BtnHelp.PerformClick()
             e.Handled = True
         End If
     End Sub
 
-    Private Sub FrmMain_Resize(sender As Object, e As EventArgs)
+    Private Sub FrmMain_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         For Each Frm As Form In Me.MdiChildren
             Frm.Size = New Size(Me.Size.Width - ChildWidth, Me.Size.Height - ChildHeight)
         Next
         LblTip.Width = (BoxTips.Size.Width - 90)
     End Sub
 
-    Private Sub FrmMain_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub FrmMain_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' IsAlive is False when the update thread was never started, for example with AutoUpdate
         ' off. CancelAsync only requests a stop; the worker has to notice it.
         If UpdatesCheck_Thread.IsAlive Then UpdatesCheck_Thread.Abort()
@@ -397,6 +413,201 @@ Partial Public Class FrmMain
         End If
     End Sub
 
+
+#End Region
+
+#Region "Home Status"
+
+    'Show the General Settings status, and count the Services Diagnostics off the UI thread.
+    Friend Sub Get_GeneralStatus()
+        Set_StatusItem(BtnGameMode, LblStatus_GameMode, IsGameMode())
+        Set_StatusItem(BtnSnapshots, LblStatus_Snapshots, My.Settings.AutoSnapshots)
+        Set_StatusItem(BtnAutoUpdate, LblStatus_AutoUpdate, My.Settings.AutoUpdate)
+        If IsProfileValidated() Then
+            If Not BWDiagnostics.IsBusy Then BWDiagnostics.RunWorkerAsync()
+        Else
+            BtnDiagnostics.Values.Image = My.Resources.Info
+            LblStatus_Diagnostics.Text = "No User Profile"
+        End If
+    End Sub
+
+    Private Sub Set_StatusItem(ByVal BtnStatus As KryptonButton, ByVal LblStatus As Label, ByVal IsEnabled As Boolean)
+        If IsEnabled Then
+            BtnStatus.Values.Image = My.Resources.Enabled
+            LblStatus.Text = "Enabled"
+        Else
+            BtnStatus.Values.Image = My.Resources.Disabled
+            LblStatus.Text = "Disabled"
+        End If
+    End Sub
+
+    Private Sub BWDiagnostics_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BWDiagnostics.DoWork
+        e.Result = Get_ProfileDiagnostics()
+    End Sub
+
+    Private Sub BWDiagnostics_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BWDiagnostics.RunWorkerCompleted
+        Dim ResultImage As Bitmap = Nothing
+        LblStatus_Diagnostics.Text = Get_DiagnosticsResult(CType(e.Result, List(Of String())), ResultImage)
+        BtnDiagnostics.Values.Image = ResultImage
+    End Sub
+
+    Private Sub BtnGameMode_Click(sender As Object, e As EventArgs) Handles BtnGameMode.Click, LblStatus_GameMode.Click
+        ' The Gaming Mode window's own switch does the work, without that window being shown.
+        FrmGameMode.BtnSwitch.PerformClick()
+    End Sub
+
+    Private Sub BtnSnapshots_Click(sender As Object, e As EventArgs) Handles BtnSnapshots.Click, LblStatus_Snapshots.Click
+        My.Settings.AutoSnapshots = Not My.Settings.AutoSnapshots
+        My.Settings.Save()
+        Get_GeneralStatus()
+    End Sub
+
+    Private Sub BtnAutoUpdate_Click(sender As Object, e As EventArgs) Handles BtnAutoUpdate.Click, LblStatus_AutoUpdate.Click
+        My.Settings.AutoUpdate = Not My.Settings.AutoUpdate
+        My.Settings.Save()
+        Get_GeneralStatus()
+    End Sub
+
+    Private Sub LblWinInfo_Click(sender As Object, e As EventArgs) Handles LblWinInfo.Click, LblCPUInfo.Click, LblMemInfo.Click
+        Try
+            Process.Start(Environment.SystemDirectory & "\msinfo32.exe")
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    'Measure CPU, memory and system disk usage every second until cancelled.
+    Private Sub BWSysUsg_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BWSysUsg.DoWork
+        Dim CPUCounter As New PerformanceCounter("Processor", "% Processor Time", "_Total")
+        ' ProgramData lies on the system disk.
+        Dim SysDrive As New IO.DriveInfo(IO.Path.GetPathRoot(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData)))
+        Do Until BWSysUsg.CancellationPending
+            BWSysUsg.ReportProgress(CInt(CPUCounter.NextValue), New Integer() { _
+                CInt(100 - My.Computer.Info.AvailablePhysicalMemory / My.Computer.Info.TotalPhysicalMemory * 100), _
+                CInt(100 - SysDrive.TotalFreeSpace / SysDrive.TotalSize * 100)})
+            Thread.Sleep(1000)
+        Loop
+    End Sub
+
+    Private Sub BWSysUsg_ProgressChanged(sender As Object, e As System.ComponentModel.ProgressChangedEventArgs) Handles BWSysUsg.ProgressChanged
+        Dim Usage() As Integer = CType(e.UserState, Integer())
+        TrkCPUUsg.AddValue(e.ProgressPercentage)
+        LblCPUUsg.Text = "CPU usage: " & e.ProgressPercentage & "%"
+        TrkMemUsg.AddValue(Usage(0))
+        LblMemUsg.Text = "Memory usage: " & Usage(0) & "%"
+        TrkDrvUsg.AddValue(Usage(1))
+        LblDrvUsg.Text = "Disk Space usage: " & Usage(1) & "%"
+    End Sub
+
+    'Delete the backups older than the days that Program Options keep them.
+    Private Sub Clean_OldSnapshots()
+        If Not IO.Directory.Exists(SnapshotsDir) Then Exit Sub
+        For Each Snapshot As IO.FileInfo In New IO.DirectoryInfo(SnapshotsDir).GetFiles("*.wss")
+            Try
+                If Snapshot.LastWriteTime < Now.AddDays(-My.Settings.Time) Then
+                    Snapshot.Attributes = IO.FileAttributes.Normal
+                    Snapshot.Delete()
+                End If
+            Catch ex As Exception
+            End Try
+        Next
+    End Sub
+
+    'Offer the product's site when the update address names a newer version. A failure stays silent.
+    Private Sub Check_Updates()
+        Try
+            Dim NewVersion As Version = Get_NewerVersion()
+            If NewVersion IsNot Nothing Then
+                Me.Invoke(Sub()
+                              If MessageBox.Show("WinTweaks " & NewVersion.ToString & " is available." & vbCrLf & "Do you want to visit the WinTweaks website?", My.Application.Info.Description, MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then
+                                  ItmWebUpdate.PerformClick()
+                              End If
+                          End Sub)
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    'Return the version that the update address names when it is newer than this one, else Nothing.
+    Friend Function Get_NewerVersion() As Version
+        Using Client As New Net.WebClient
+            Dim NewVersion As New Version(Client.DownloadString(My.Settings.UpdateURL).Trim)
+            If NewVersion > My.Application.Info.Version Then Return NewVersion
+        End Using
+        Return Nothing
+    End Function
+
+    'Apply the Services Profile given on the command line, as the Services Profiles window applies one.
+    Private Sub Check_SrvcProfile()
+        If IsGameMode() Then
+            MessageBox.Show("Applying Services Profiles can not be performed during Gaming Mode.", My.Application.Info.Description, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+            Exit Sub
+        End If
+        If My.Settings.AutoSnapshots Then
+            Create_AutoSnapshot()
+            If CInt(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\MeltaBex\WinTweaks", "HideSnapshotDlg", 0)) <> 1 Then
+                FrmSnapshotNote.ShowDialog(Me)
+            End If
+        End If
+        Try
+            Dim SrvcProfileReader As New IO.StreamReader(My.Application.CommandLineArgs.Item(0), System.Text.Encoding.Default)
+            Dim ProfileVersion As String() = SrvcProfileReader.ReadToEnd.Split("!"c)
+            SrvcProfileReader.Close()
+            If ProfileVersion(0).Trim >= 1.2 Then
+                FrmProgress.LblProgress.Text = "Applying Windows Services Profile..."
+                BWProfiles.RunWorkerAsync(My.Application.CommandLineArgs.Item(0))
+                FrmProgress.ShowDialog(Me)
+            Else
+                MessageBox.Show("The selected Services Profile is not compatible with" & vbCrLf & "this version of WinTweaks.", My.Application.Info.Description, MessageBoxButtons.OK, MessageBoxIcon.Stop, MessageBoxDefaultButton.Button1)
+            End If
+        Catch ex As Exception
+            MessageBox.Show("The selected Services Profile is missing or corrupted.", My.Application.Info.Description, MessageBoxButtons.OK, MessageBoxIcon.Stop, MessageBoxDefaultButton.Button1)
+        End Try
+    End Sub
+
+    Private Sub BWProfiles_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BWProfiles.DoWork
+        Apply_SrvcProfile(CStr(e.Argument))
+    End Sub
+
+    Private Sub BWProfiles_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BWProfiles.RunWorkerCompleted
+        FrmProgress.Text = "Finished"
+        FrmProgress.PicProgress.Image = My.Resources.Finish
+        FrmProgress.LblProgress.Text = "Applying Services Profile completed."
+        FrmProgress.PBProgress.Value = 100
+        FrmProgress.BtnOK.Enabled = True
+    End Sub
+
+#End Region
+
+#Region "Program Tips"
+
+    Private Sub Set_ProgramTip()
+        LblTip.Text = ProgramTips(_TipIndex)
+    End Sub
+
+    Private Sub BtnTipNext_Click(sender As Object, e As EventArgs) Handles BtnTipNext.Click, TmrTips.Tick
+        _TipIndex = (_TipIndex + 1) Mod ProgramTips.Length
+        Set_ProgramTip()
+    End Sub
+
+    Private Sub BtnTipPrev_Click(sender As Object, e As EventArgs) Handles BtnTipPrev.Click
+        _TipIndex = (_TipIndex + ProgramTips.Length - 1) Mod ProgramTips.Length
+        Set_ProgramTip()
+    End Sub
+
+    Private Sub BtnColTips_Click(sender As Object, e As EventArgs) Handles BtnColTips.Click
+        ' Nothing lies below Tips, so only the box itself changes.
+        If BtnColTips.Type = PaletteButtonSpecStyle.RibbonMinimize Then
+            'Shrink
+            BoxTips.Size = New Size(BoxTips.Size.Width, BoxTips.Size.Height - PnlTipsHeight)
+            BtnColTips.Type = PaletteButtonSpecStyle.RibbonExpand
+            My.Settings.ColTips = True
+        Else
+            'Expand
+            BoxTips.Size = New Size(BoxTips.Size.Width, BoxTips.Size.Height + PnlTipsHeight)
+            BtnColTips.Type = PaletteButtonSpecStyle.RibbonMinimize
+            My.Settings.ColTips = False
+        End If
+    End Sub
 
 #End Region
 

@@ -644,7 +644,7 @@ Public Class FrmSrvcMngr
     ''' <summary>
     ''' Every startup value other than 2 or 3 is reported as Disabled.
     ''' </summary>
-    Private Shared Function Get_StartupStr(SrvcName As String) As String
+    Friend Shared Function Get_StartupStr(SrvcName As String) As String
         Select Case Get_SrvcStartup(SrvcName)
             Case 2
                 Return "Automatic"
