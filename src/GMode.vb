@@ -219,6 +219,7 @@ Module GMode
         ' The key was created volatile, so Windows drops it when the user hive unloads at
         ' logoff or restart. GMFile is an ordinary file and outlives it.
         k1.SetValue("GameMode", 1, RegistryValueKind.DWord)
+        k1.Close()
     End Sub
 
     ''' <summary>

@@ -4,8 +4,8 @@ Imports System.Threading
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Runs the program's code as the program runs it: on a Windows Forms thread of its own (so each test gets fresh
-''' default forms), against a registry, documents folder and settings that each test starts empty.
+''' Runs the program's code as the program runs it: on a Windows Forms thread (with fresh default forms for each
+''' test), against a registry, documents folder and settings that each test starts empty.
 ''' </summary>
 Module TestHost
 
@@ -18,28 +18,52 @@ Module TestHost
         End Get
     End Property
 
+    ' Mono's Windows Forms marshals every worker's results to the first UI thread, so all tests run on that one thread.
+    Private ReadOnly Work As New Concurrent.BlockingCollection(Of Action)
+    Private UIThread As Thread
+
     Sub Run(Body As Action)
+        ' The stand-in sc.exe lies beside the tests.
+        If Not Environment.GetEnvironmentVariable("PATH").StartsWith(AppDomain.CurrentDomain.BaseDirectory) Then
+            Environment.SetEnvironmentVariable("PATH", AppDomain.CurrentDomain.BaseDirectory & Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
+        End If
         Registry.LocalMachine.DeleteSubKeyTree(ServicesKey, False)
         Registry.CurrentUser.DeleteSubKeyTree("Software\MeltaBex", False)
         If Directory.Exists(Common.RootDir) Then Directory.Delete(Common.RootDir, True)
         Settings.Reset()
         Settings.WaitInterval = 0
         Settings.AutoUpdate = False
+        If UIThread Is Nothing Then
+            UIThread = New Thread(Sub()
+                                      SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext)
+                                      For Each Item As Action In Work.GetConsumingEnumerable()
+                                          Item()
+                                      Next
+                                  End Sub) With {.IsBackground = True}
+            UIThread.SetApartmentState(ApartmentState.STA)
+            UIThread.Start()
+        End If
         Dim Failure As Exception = Nothing
-        Dim UIThread As New Thread(Sub()
-                                       SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext)
-                                       Try
-                                           Body()
-                                       Catch ex As Exception
-                                           Failure = ex
-                                       End Try
-                                       For Each Frm As Form In Application.OpenForms.Cast(Of Form).ToList
-                                           Frm.Dispose()
-                                       Next
-                                   End Sub)
-        UIThread.SetApartmentState(ApartmentState.STA)
-        UIThread.Start()
-        UIThread.Join()
+        Using Done As New ManualResetEventSlim
+            Work.Add(Sub()
+                         Try
+                             SetCommandLine()
+                             Body()
+                         Catch ex As Exception
+                             Failure = ex
+                         Finally
+                             ' Fresh default forms for the next test.
+                             For Each Prop As PropertyInfo In GetType(WinTweaks.My.MyProject.MyForms).GetProperties()
+                                 If GetType(Form).IsAssignableFrom(Prop.PropertyType) Then Prop.SetValue(Forms, Nothing, Nothing)
+                             Next
+                             For Each Frm As Form In Application.OpenForms.Cast(Of Form).ToList
+                                 Frm.Dispose()
+                             Next
+                             Done.Set()
+                         End Try
+                     End Sub)
+            Done.Wait()
+        End Using
         If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
     End Sub
 
@@ -49,7 +73,7 @@ Module TestHost
             Key.SetValue("StandInName", Name)
             Key.SetValue("DisplayName", Name & " Service")
             Key.SetValue("Description", "Runs " & Name & ".")
-            Key.SetValue("ImagePath", "/nowhere/" & Name & ".exe")
+            Key.SetValue("ImagePath", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "svchost.exe") & " -k " & Name)
             Key.SetValue("Start", Start, RegistryValueKind.DWord)
             If DependOn.Length > 0 Then Key.SetValue("DependOnService", DependOn, RegistryValueKind.MultiString)
         End Using
@@ -63,6 +87,11 @@ Module TestHost
         Return New ServiceProcess.ServiceController(Name).Status
     End Function
 
+    ' Sets a service's run state in the stand-in (without it, Automatic counts as Running and the rest as Stopped).
+    Sub SetStatus(Name As String, State As ServiceProcess.ServiceControllerStatus)
+        Registry.SetValue("HKEY_LOCAL_MACHINE\" & ServicesKey & "\" & Name, "StandInStatus", CInt(State))
+    End Sub
+
     ' Pumps the UI thread's messages until Condition holds, and fails after Seconds.
     Sub WaitFor(Condition As Func(Of Boolean), Optional Seconds As Integer = 15)
         Dim Deadline As Date = Now.AddSeconds(Seconds)
@@ -71,6 +100,78 @@ Module TestHost
             Application.DoEvents()
             Thread.Sleep(20)
         Loop
+    End Sub
+
+    ' Shows the home window as the program starts it, and waits until its start-up work has run.
+    Function ShowMain() As FrmMain
+        Dim Main As FrmMain = Forms.FrmMain
+        Main.Show()
+        WaitFor(Function() Main.Opacity >= 1 AndAlso Main.LblCPUUsg.Text <> "CPU usage:")
+        Return Main
+    End Function
+
+    Sub CloseMain(Main As FrmMain)
+        Main.Close()
+        WaitFor(Function() Not Main.BWSysUsg.IsBusy AndAlso Not Main.BWDiagnostics.IsBusy)
+    End Sub
+
+    ' Answers all thirteen User Profile questions (1 Yes, 2 No).
+    Sub SetProfile(Answer As Integer)
+        For Each Question As String In {"Printer", "Scanner", "TabletPC", "Internet", "Network", "WirelessNet", "WinAero", "MediaCntr", "WinUpdate", "Compatibility", "WinDefender", "WinFirewall", "WinBackup"}
+            Settings(Question) = Answer
+        Next
+    End Sub
+
+    ' Opens a dialog by the user's click (Open) and runs Body on it once it shows; the dialog is closed if Body
+    ' leaves it open, and a failure in Body fails the test.
+    Sub WithDialog(Of T As Form)(Driver As DialogDriver, Open As Action, Body As Action(Of T))
+        Dim Failure As Exception = Nothing
+        Driver.OnDialog = Sub(Frm)
+                              If Not TypeOf Frm Is T Then Exit Sub
+                              Try
+                                  Body(CType(Frm, T))
+                              Catch ex As Exception
+                                  Failure = ex
+                              Finally
+                                  If Frm.Visible AndAlso Frm.DialogResult = DialogResult.None Then Frm.Close()
+                              End Try
+                          End Sub
+        Open()
+        Driver.OnDialog = Nothing
+        If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
+    End Sub
+
+    ' Like WithDialog, for a dialog whose Body opens dialogs of its own (message boxes, further windows): Body runs
+    ' from the dialog's message loop instead of inside the driver's tick, because Mono's timer does not tick again
+    ' while its Tick handler runs, so the driver could not answer them.
+    Sub WithDialogOpeningDialogs(Of T As Form)(Driver As DialogDriver, Open As Action, Body As Action(Of T))
+        Dim Failure As Exception = Nothing
+        Driver.OnDialog = Sub(Frm)
+                              If Not TypeOf Frm Is T Then Exit Sub
+                              Frm.BeginInvoke(Sub()
+                                                  Try
+                                                      Body(CType(Frm, T))
+                                                  Catch ex As Exception
+                                                      Failure = ex
+                                                  Finally
+                                                      If Frm.Visible AndAlso Frm.DialogResult = DialogResult.None Then Frm.Close()
+                                                  End Try
+                                              End Sub)
+                          End Sub
+        Open()
+        Driver.OnDialog = Nothing
+        If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
+    End Sub
+
+    ' Clicks a control that has no PerformClick (a link label, a box's header) as the user's click does.
+    Sub UserClick(Ctrl As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Ctrl, New Object() {EventArgs.Empty})
+    End Sub
+
+    ' Raises an event that only the user's input raises (e.g. UserEvent(List, "ColumnClick", New ColumnClickEventArgs(1))),
+    ' through the control's own On<Event> method.
+    Sub UserEvent(Ctrl As Control, EventName As String, Args As EventArgs)
+        Ctrl.GetType.GetMethod("On" & EventName, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {Args.GetType}, Nothing).Invoke(Ctrl, New Object() {Args})
     End Sub
 
     ' Sets the switches that My.Application.CommandLineArgs hands the program.
@@ -100,6 +201,8 @@ Class DialogDriver
     Private Sub Tmr_Tick(sender As Object, e As EventArgs) Handles Tmr.Tick
         If Busy Then Exit Sub
         Busy = True
+        ' A dialog shown again is answered again.
+        Seen.RemoveWhere(Function(Frm) Not Frm.Visible)
         Dim Opened As Form = Nothing
         For Each Frm As Form In Application.OpenForms.Cast(Of Form).ToList
             If Not Frm.Visible Then Continue For
