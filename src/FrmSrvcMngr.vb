@@ -261,6 +261,7 @@ Public Class FrmSrvcMngr
 
         LstServices.ListViewItemSorter = New ListViewSort(e.Column, sort_order)
         LstServices.Sort()
+        If LstServices.SelectedItems.Count > 0 Then SrvcIndex = LstServices.SelectedItems(0).Index
     End Sub
 
     Private Sub TmrWait_Tick(sender As System.Object, e As System.EventArgs) Handles TmrWait.Tick

@@ -122,44 +122,33 @@ Module TestHost
         Next
     End Sub
 
-    ' Opens a dialog by the user's click (Open) and runs Body on it once it shows; the dialog is closed if Body
-    ' leaves it open, and a failure in Body fails the test.
+    ' Opens a dialog by the user's click (Open) and runs Body on it once it shows, while Driver answers the others;
+    ' a failure in Body fails the test, and a dialog that Body leaves open is closed. A timer of its own finds the
+    ' dialog each time it opens, even when it opens again before the driver's next tick. Body runs as a message of
+    ' the dialog's loop, and the dialog is hidden after it: Mono fires timers without ending its wait for a message,
+    ' and its loop sees a dialog closed only when a message comes.
     Sub WithDialog(Of T As Form)(Driver As DialogDriver, Open As Action, Body As Action(Of T))
         Dim Failure As Exception = Nothing
-        Driver.OnDialog = Sub(Frm)
-                              If Not TypeOf Frm Is T Then Exit Sub
-                              Try
-                                  Body(CType(Frm, T))
-                              Catch ex As Exception
-                                  Failure = ex
-                              Finally
-                                  If Frm.Visible AndAlso Frm.DialogResult = DialogResult.None Then Frm.Close()
-                              End Try
-                          End Sub
-        Open()
-        Driver.OnDialog = Nothing
-        If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
-    End Sub
-
-    ' Like WithDialog, for a dialog whose Body opens dialogs of its own (message boxes, further windows): Body runs
-    ' from the dialog's message loop instead of inside the driver's tick, because Mono's timer does not tick again
-    ' while its Tick handler runs, so the driver could not answer them.
-    Sub WithDialogOpeningDialogs(Of T As Form)(Driver As DialogDriver, Open As Action, Body As Action(Of T))
-        Dim Failure As Exception = Nothing
-        Driver.OnDialog = Sub(Frm)
-                              If Not TypeOf Frm Is T Then Exit Sub
-                              Frm.BeginInvoke(Sub()
-                                                  Try
-                                                      Body(CType(Frm, T))
-                                                  Catch ex As Exception
-                                                      Failure = ex
-                                                  Finally
-                                                      If Frm.Visible AndAlso Frm.DialogResult = DialogResult.None Then Frm.Close()
-                                                  End Try
-                                              End Sub)
-                          End Sub
-        Open()
-        Driver.OnDialog = Nothing
+        Dim Started As Boolean
+        Using Tmr As New System.Windows.Forms.Timer With {.Interval = 50}
+            AddHandler Tmr.Tick, Sub()
+                                     Dim Dlg As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(Frm) Frm.Visible AndAlso Frm.Modal)
+                                     If Started OrElse Dlg Is Nothing Then Exit Sub
+                                     Started = True
+                                     Dlg.BeginInvoke(Sub()
+                                                         Try
+                                                             Body(Dlg)
+                                                         Catch ex As Exception
+                                                             Failure = ex
+                                                         Finally
+                                                             If Dlg.Visible AndAlso Dlg.DialogResult = DialogResult.None Then Dlg.Close()
+                                                             If Dlg.Visible Then Dlg.Hide()
+                                                         End Try
+                                                     End Sub)
+                                 End Sub
+            Tmr.Start()
+            Open()
+        End Using
         If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
     End Sub
 
