@@ -246,7 +246,8 @@ Module Common
             Dim Wanted As String = If(CInt(My.Settings.Item(Answer(0))) = 1, "Automatic", "Disabled")
             For i As Integer = 1 To Answer.Length - 1
                 ' A missing service reads 0, and a driver 0 or 1, so only 2 to 4 are listed.
-                If WinTweaks.Common.Get_SrvcStartup(Answer(i)) >= 2 AndAlso WinTweaks.Common.Get_SrvcStartup(Answer(i)) <= 4 Then
+                Dim Startup As Byte = WinTweaks.Common.Get_SrvcStartup(Answer(i))
+                If Startup >= 2 AndAlso Startup <= 4 Then
                     Rows.Add(New String() {Answer(i), FrmSrvcMngr.Get_StartupStr(Answer(i)), Wanted})
                 End If
             Next
