@@ -29,6 +29,7 @@ Public Class FrmAuto
     End Sub
 
     Private Sub BtnOptimize_Click(sender As Object, e As EventArgs) Handles BtnOptimize.Click
+        If Not IsProfileValidated() Then Exit Sub
         If IsGameMode() Then
             MessageBox.Show("Automatic TuneUp can not be performed during Gaming Mode.", My.Application.Info.Description, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub

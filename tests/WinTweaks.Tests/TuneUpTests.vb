@@ -57,6 +57,13 @@ Public Class TuneUpTests
                 End Using
                 Assert.True(Main.PnlHome.Visible)
                 Assert.False(Forms.FrmAuto.Visible)
+                ' As /doautotuneup does after that cancel: Optimize on the hidden form changes nothing.
+                Registry.SetValue("HKEY_CURRENT_USER\Software\MeltaBex\WinTweaks\GameMode", "GameMode", 0)
+                Using Driver As New DialogDriver
+                    Forms.FrmAuto.BtnOptimize.PerformClick()
+                    Assert.Empty(Driver.Progress)
+                End Using
+                Assert.Equal({2, 4, 2, 4}, {Startup("Spooler"), Startup("Dhcp"), Startup("Dnscache"), Startup("Themes")})
                 CloseMain(Main)
             End Sub)
     End Sub
