@@ -15,7 +15,7 @@ Public Class FrmAbout
     ''' </summary>
     Private Sub FrmAbout_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F1 Then
-            Help.ShowHelp(Me, Application.StartupPath & "\help.url", HelpNavigator.Topic, "Welcome.htm")
+            FrmAbout_HelpButtonClicked(Me, New System.ComponentModel.CancelEventArgs)
             e.Handled = True
         End If
     End Sub
@@ -28,6 +28,7 @@ Public Class FrmAbout
         Else
             MessageBox.Show("This is a Free version of WinTweaks by MeltaBex, please visit: www.product-site.example for Help and Info.", My.Application.Info.Description, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End If
+        e.Cancel = True
     End Sub
 
     Private Sub FrmAbout_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing

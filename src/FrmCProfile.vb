@@ -26,7 +26,7 @@ Public Class FrmCProfile
     Private Sub FrmCProfile_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         ' handle context sensetive Help
         If e.KeyCode = Keys.F1 Then
-            Help.ShowHelp(Me, Application.StartupPath & "\help.url", HelpNavigator.Topic, "Services Profiles.htm")
+            FrmCProfile_HelpButtonClicked(Me, New System.ComponentModel.CancelEventArgs)
             e.Handled = True
         End If
     End Sub
@@ -38,6 +38,7 @@ Public Class FrmCProfile
         Else
             MessageBox.Show("This is a Free version of WinTweaks by Northwind Software, please visit: www.servicetuner.example for Help and Info.", My.Application.Info.Description, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, 0, False)
         End If
+        e.Cancel = True
     End Sub
 
     ''' <summary>

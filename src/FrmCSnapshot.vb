@@ -13,7 +13,7 @@ Public Class FrmCSnapshot
     Private Sub FrmCSnapshot_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' KeyPreview is set on the form, so F1 arrives here even while a text box has focus.
         If e.KeyCode = Keys.F1 Then
-            Call Help.ShowHelp(Me, Application.StartupPath & "\help.url", HelpNavigator.Topic, "Services Snapshots.htm")
+            FrmCSnapshot_HelpButtonClicked(Me, New System.ComponentModel.CancelEventArgs)
             e.Handled = True
         End If
     End Sub
@@ -24,6 +24,7 @@ Public Class FrmCSnapshot
         Else
             MessageBox.Show("This is a Free version of WinTweaks by MeltaBex.example, please visit: www.wintweaks.example for Help and Info.", My.Application.Info.Description, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, CType(0, MessageBoxOptions), False)
         End If
+        e.Cancel = True
     End Sub
 
     Private Sub FrmCSnapshot_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

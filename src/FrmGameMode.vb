@@ -6,7 +6,7 @@ Public Class FrmGameMode
             ' paints them in one pass. This cuts flicker when the many checkboxes repaint.
             Const WS_EX_COMPOSITED As Integer = &H2000000
             Dim cp As CreateParams = MyBase.CreateParams
-            cp.ExStyle = WS_EX_COMPOSITED
+            cp.ExStyle = cp.ExStyle Or WS_EX_COMPOSITED
             Return cp
         End Get
     End Property
@@ -27,6 +27,7 @@ Public Class FrmGameMode
             ' means no exception is thrown if the subkey is already missing. The main window's
             ' status is then refreshed to match.
             RegSubkey.DeleteSubKey("GameMode", False)
+            RegSubkey.Close()
             FrmMain.Get_GeneralStatus()
         End If
     End Sub
@@ -237,6 +238,8 @@ Public Class FrmGameMode
         ' The message comes from the mode as it stands after the work, not from the direction that
         ' was requested.
         If IsGameMode() = True Then FrmProgress.LblProgress.Text = "Switching to Gaming Mode completed." Else FrmProgress.LblProgress.Text = "Switching to Normal Mode completed."
+        ' A failure inside the work is shown in place of the completion message.
+        If e.Error IsNot Nothing Then FrmProgress.LblProgress.Text = "Switching failed: " & e.Error.Message
         ' With the default Maximum of 100, this fills the bar.
         FrmProgress.PBProgress.Value = 100
         ' Enabling OK lets the user close the modal progress window. That returns control to

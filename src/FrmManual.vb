@@ -110,9 +110,9 @@ Public Class FrmManual
                     FrmSnapshotNote.ShowDialog(Me)
                 End If
             End If
-            If My.Settings.ExportDetails Then
-                ' Rows are appended by Apply_SrvcSetting only while this flag is set.
-                IsDetailsEnabled = True
+            ' Rows are appended by Apply_SrvcSetting only while this flag is set.
+            IsDetailsEnabled = My.Settings.ExportDetails
+            If IsDetailsEnabled Then
                 StrBld.Clear()
                 StrBld.AppendLine(
                 "<!DOCTYPE html PUBLIC ""-//W3C//DTD XHTML 1.0 Transitional//EN"" ""http://www.w3.org/TR/xhtml1/DTD/xhtml1-transitional.dtd"">")
@@ -564,11 +564,16 @@ Public Class FrmManual
 
             End Try
         ElseIf CboCntrl.SelectedIndex = 1 Then
-            SrvcCntrl.StartupType = "Manual"
-            If IsDetailsEnabled Then
-                StrBld.AppendLine("<tr><td>" & CboCntrl.Tag.ToString & "</td><td>" & SrvcCntrl.DisplayName & _
-                                  "</td><td>" & SrvcCntrl.Status.ToString & "</td><td>Manual</td>")
-            End If
+            ' Index 1 sets Manual. A failure here drops the report row as well.
+            Try
+                SrvcCntrl.StartupType = "Manual"
+                If IsDetailsEnabled Then
+                    StrBld.AppendLine("<tr><td>" & CboCntrl.Tag.ToString & "</td><td>" & SrvcCntrl.DisplayName & _
+                                      "</td><td>" & SrvcCntrl.Status.ToString & "</td><td>Manual</td>")
+                End If
+            Catch ex As Exception
+
+            End Try
         ElseIf CboCntrl.SelectedIndex = 2 Then
             ' Index 2 sets Disabled, then stops a Running or StartPending service with the same 2
             ' second wait. A failure here also drops the report row.

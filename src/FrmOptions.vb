@@ -9,10 +9,10 @@ Public Class FrmOptions
         Me.Opacity = 1
     End Sub
     Private Sub FrmOptions_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        ' KeyPreview is set, so F1 reaches the form even when a child control has focus. Unlike
-        ' the help button, this path does not check that help.url exists.
+        ' KeyPreview is set, so F1 reaches the form even when a child control has focus. It takes
+        ' the help button's path, which checks that help.url exists.
         If e.KeyCode = Keys.F1 Then
-            Help.ShowHelp(Me, Application.StartupPath & "\help.url", HelpNavigator.Topic, "Options.htm")
+            FrmOptions_HelpButtonClicked(Me, New System.ComponentModel.CancelEventArgs)
             e.Handled = True
         End If
     End Sub
@@ -22,6 +22,7 @@ Public Class FrmOptions
         Else
             MessageBox.Show("This is a Free version of WinTweaks by Example Software, please visit: www.product-site.example for Help and Info.", My.Application.Info.Description, MessageBoxButtons.OK, MessageBoxIcon.Stop)
         End If
+        e.Cancel = True
     End Sub
     Private Sub FrmOptions_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Me.Opacity = 0

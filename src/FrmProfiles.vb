@@ -44,7 +44,7 @@ Public Class FrmProfiles
 
         Select Case e.KeyCode
             Case Keys.F1
-                Help.ShowHelp(Me, Application.StartupPath & "\help.url", HelpNavigator.Topic, "Services Profiles.htm")
+                FrmProfiles_HelpButtonClicked(Me, New System.ComponentModel.CancelEventArgs)
                 e.Handled = True
             Case Keys.F5
                 Call Me.Get_SrvcProfiles()
@@ -60,6 +60,7 @@ Public Class FrmProfiles
         Else
             MessageBox.Show("This is a Free version of WinTweaks by vendor.example, please visit: www.product.example for Help and Info.", My.Application.Info.Description, MessageBoxButtons.OK, MessageBoxIcon.Stop, MessageBoxDefaultButton.Button1)
         End If
+        e.Cancel = True
 
     End Sub
 

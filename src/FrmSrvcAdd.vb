@@ -14,7 +14,7 @@ Public Class FrmSrvcAdd
 
     Private Sub FrmSrvcAdd_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F1 Then
-            Help.ShowHelp(Me, Application.StartupPath & "\help.url", HelpNavigator.Topic, "Services Manager.htm")
+            FrmSrvcAdd_HelpButtonClicked(Me, New System.ComponentModel.CancelEventArgs)
             e.Handled = True
         End If
     End Sub
@@ -25,6 +25,7 @@ Public Class FrmSrvcAdd
         Else
             MessageBox.Show("This is a Free version of WinTweaks by vendor.example, please visit: www.product-help.example for Help and Info.", My.Application.Info.Description, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End If
+        e.Cancel = True
     End Sub
 
     Private Sub BtnBrowse_Click(sender As Object, e As EventArgs) Handles BtnBrowse.Click

@@ -15,8 +15,8 @@ Public Class FrmSrvcMngr
     Dim SearchEngine As String
     Dim Services As ServiceController()
     ''' <summary>
-    ''' A single controller is reused for every operation. Each user sets ServiceName first and
-    ''' calls Close() afterwards.
+    ''' A single controller is reused for every operation on the UI thread; each worker thread has its
+    ''' own. Each user sets ServiceName first and calls Close() afterwards.
     ''' </summary>
     Dim SrvcCntrl As New ServiceControllerEx.ServiceControllerEx()
     Dim PaleGreenColor As Color = Color.FromArgb(192, 255, 192)
@@ -62,7 +62,7 @@ Public Class FrmSrvcMngr
 
     Private Sub FrmSrvcMngr_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F1 Then
-            Help.ShowHelp(Me, Application.StartupPath & "\help.url", HelpNavigator.Topic, "Services Manager.htm")
+            FrmSrvcMngr_HelpButtonClicked(Me, New System.ComponentModel.CancelEventArgs)
             e.Handled = True
         End If
     End Sub
@@ -73,6 +73,7 @@ Public Class FrmSrvcMngr
         Else
             MessageBox.Show("This is a Free version of WinTweaks by MeltaBex, please visit: www.product-help.example for Help and Info.", My.Application.Info.Description, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, 0, False)
         End If
+        e.Cancel = True
     End Sub
 
     Private Sub FrmSrvcMngr_ResizeBegin(sender As Object, e As System.EventArgs) Handles MyBase.ResizeBegin
@@ -123,9 +124,9 @@ Public Class FrmSrvcMngr
         For ctr As Integer = 0 To LstServices.SelectedItems.Count - 1
             SrvcIndex = LstServices.SelectedItems(ctr).Index
         Next
-        DisplayName = LstServices.Items.Item(SrvcIndex).Text
-        RegistryName = LstServices.Items.Item(SrvcIndex).SubItems(1).Text
         Try
+            DisplayName = LstServices.Items.Item(SrvcIndex).Text
+            RegistryName = LstServices.Items.Item(SrvcIndex).SubItems(1).Text
             With SrvcCntrl
                 .ServiceName = RegistryName
                 If .Status = ServiceControllerStatus.Running OrElse .Status = ServiceControllerStatus.StartPending Then
@@ -469,13 +470,14 @@ Public Class FrmSrvcMngr
     'Thread to start a stopped service
     Private Sub StartSrvc()
         Control.CheckForIllegalCrossThreadCalls = False
-        ' The row index is captured once at thread start, so later selection changes do not
-        ' redirect which row gets the final status. The buttons and menu items are updated only if
-        ' that row is still the selected one.
-        Dim CurSrv As Integer = SrvcIndex
-        Dim CurSrvStatus As String = LstServices.Items.Item(CurSrv).SubItems(2).Text
+        ' The row is captured once at thread start, so later selection changes or a reload of the
+        ' list do not redirect which row gets the final status. The buttons and menu items are
+        ' updated only if that row is still the selected one.
+        Dim SrvcCntrl As New ServiceController
+        Dim CurSrv As ListViewItem = LstServices.Items.Item(SrvcIndex)
+        Dim CurSrvStatus As String = CurSrv.SubItems(2).Text
         Try
-            SrvcCntrl.ServiceName = LstServices.Items.Item(CurSrv).SubItems(1).Text
+            SrvcCntrl.ServiceName = CurSrv.SubItems(1).Text
             If CurSrvStatus = "Start Pending" Then
                 SrvcCntrl.Start()
             Else
@@ -484,8 +486,8 @@ Public Class FrmSrvcMngr
             ' WaitForStatus waits at most 2 seconds and throws a TimeoutException if the target
             ' state is not reached. The catch then shows whatever status the service reached.
             SrvcCntrl.WaitForStatus(ServiceControllerStatus.Running, TimeSpan.FromSeconds(2))
-            LstServices.Items.Item(CurSrv).SubItems(2).Text = SrvcCntrl.Status.ToString
-            If SrvcIndex = CurSrv Then
+            CurSrv.SubItems(2).Text = SrvcCntrl.Status.ToString
+            If LstServices.SelectedItems.Contains(CurSrv) Then
                 If SrvcCntrl.Status = ServiceControllerStatus.Running OrElse SrvcCntrl.Status = ServiceControllerStatus.StartPending Then
                     BtnStart.Enabled = ButtonEnabled.False
                     BtnStop.Enabled = ButtonEnabled.True
@@ -503,7 +505,7 @@ Public Class FrmSrvcMngr
                 End If
             End If
         Catch ex As Exception
-            LstServices.Items.Item(CurSrv).SubItems(2).Text = SrvcCntrl.Status.ToString
+            CurSrv.SubItems(2).Text = SrvcCntrl.Status.ToString
         End Try
         ' Close releases the handle. The next user sets ServiceName again before any call.
         SrvcCntrl.Close()
@@ -511,13 +513,14 @@ Public Class FrmSrvcMngr
     'Thread to stop a running service
     Private Sub StopSrvc()
         Control.CheckForIllegalCrossThreadCalls = False
-        Dim CurSrv As Integer = SrvcIndex
+        Dim SrvcCntrl As New ServiceController
+        Dim CurSrv As ListViewItem = LstServices.Items.Item(SrvcIndex)
         Try
-            SrvcCntrl.ServiceName = LstServices.Items.Item(CurSrv).SubItems(1).Text
+            SrvcCntrl.ServiceName = CurSrv.SubItems(1).Text
             SrvcCntrl.Stop()
             SrvcCntrl.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromSeconds(2))
-            LstServices.Items.Item(CurSrv).SubItems(2).Text = SrvcCntrl.Status.ToString
-            If SrvcIndex = CurSrv Then
+            CurSrv.SubItems(2).Text = SrvcCntrl.Status.ToString
+            If LstServices.SelectedItems.Contains(CurSrv) Then
                 If SrvcCntrl.Status = ServiceControllerStatus.Stopped OrElse SrvcCntrl.Status = ServiceControllerStatus.StopPending Then
                     BtnStart.Enabled = ButtonEnabled.True
                     BtnStop.Enabled = ButtonEnabled.False
@@ -530,20 +533,21 @@ Public Class FrmSrvcMngr
                 End If
             End If
         Catch ex As Exception
-            LstServices.Items.Item(CurSrv).SubItems(2).Text = SrvcCntrl.Status.ToString
+            CurSrv.SubItems(2).Text = SrvcCntrl.Status.ToString
         End Try
         SrvcCntrl.Close()
     End Sub
     'Thread to pause a running service
     Private Sub PauseSrvc()
         Control.CheckForIllegalCrossThreadCalls = False
-        Dim CurSrv As Integer = SrvcIndex
+        Dim SrvcCntrl As New ServiceController
+        Dim CurSrv As ListViewItem = LstServices.Items.Item(SrvcIndex)
         Try
-            SrvcCntrl.ServiceName = LstServices.Items.Item(CurSrv).SubItems(1).Text
+            SrvcCntrl.ServiceName = CurSrv.SubItems(1).Text
             SrvcCntrl.Pause()
             SrvcCntrl.WaitForStatus(ServiceControllerStatus.Paused, TimeSpan.FromSeconds(2))
-            LstServices.Items.Item(CurSrv).SubItems(2).Text = SrvcCntrl.Status.ToString
-            If SrvcIndex = CurSrv Then
+            CurSrv.SubItems(2).Text = SrvcCntrl.Status.ToString
+            If LstServices.SelectedItems.Contains(CurSrv) Then
                 If SrvcCntrl.Status = ServiceControllerStatus.Paused OrElse SrvcCntrl.Status = ServiceControllerStatus.PausePending Then
                     BtnStart.Enabled = ButtonEnabled.True
                     BtnStop.Enabled = ButtonEnabled.False
@@ -556,16 +560,17 @@ Public Class FrmSrvcMngr
                 End If
             End If
         Catch ex As Exception
-            LstServices.Items.Item(CurSrv).SubItems(2).Text = SrvcCntrl.Status.ToString
+            CurSrv.SubItems(2).Text = SrvcCntrl.Status.ToString
         End Try
         SrvcCntrl.Close()
     End Sub
     'Thread to stop a running service, waits for x seconds, and restart the service again
     Private Sub RestartSrvc()
         Control.CheckForIllegalCrossThreadCalls = False
-        Dim CurSrv As Integer = SrvcIndex
+        Dim SrvcCntrl As New ServiceController
+        Dim CurSrv As ListViewItem = LstServices.Items.Item(SrvcIndex)
         Try
-            SrvcCntrl.ServiceName = LstServices.Items.Item(CurSrv).SubItems(1).Text
+            SrvcCntrl.ServiceName = CurSrv.SubItems(1).Text
             SrvcCntrl.Stop()
             SrvcCntrl.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromSeconds(2))
             ' There is a fixed 2-second pause between stop and start. With both waits, a restart
@@ -573,8 +578,8 @@ Public Class FrmSrvcMngr
             System.Threading.Thread.Sleep(2000)
             SrvcCntrl.Start()
             SrvcCntrl.WaitForStatus(ServiceControllerStatus.Running, TimeSpan.FromSeconds(2))
-            LstServices.Items.Item(CurSrv).SubItems(2).Text = SrvcCntrl.Status.ToString
-            If SrvcIndex = CurSrv Then
+            CurSrv.SubItems(2).Text = SrvcCntrl.Status.ToString
+            If LstServices.SelectedItems.Contains(CurSrv) Then
                 If SrvcCntrl.Status = ServiceControllerStatus.Running OrElse SrvcCntrl.Status = ServiceControllerStatus.StartPending Then
                     BtnStart.Enabled = ButtonEnabled.False
                     BtnStop.Enabled = ButtonEnabled.True
@@ -592,7 +597,7 @@ Public Class FrmSrvcMngr
                 End If
             End If
         Catch ex As Exception
-            LstServices.Items.Item(CurSrv).SubItems(2).Text = SrvcCntrl.Status.ToString
+            CurSrv.SubItems(2).Text = SrvcCntrl.Status.ToString
         End Try
         SrvcCntrl.Close()
     End Sub

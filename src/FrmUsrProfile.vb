@@ -156,7 +156,7 @@ Public Class FrmUsrProfile
         If e.KeyCode = Keys.F1 Then
             ' KeyPreview on the form lets F1 reach this handler even while a combo box has focus.
             ' Marking it handled stops the focused control from processing the key as well.
-            Help.ShowHelp(Me, Application.StartupPath & "\help.url", HelpNavigator.Topic, "User Profile.htm")
+            FrmUsrProfile_HelpButtonClicked(Me, New System.ComponentModel.CancelEventArgs)
             e.Handled = True
         End If
     End Sub
@@ -170,6 +170,7 @@ Public Class FrmUsrProfile
         Else
             MessageBox.Show("This is a Free version of WinTweaks by Vendor.example, please visit: www.product-site.example for Help and Info.", My.Application.Info.Description, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
+        e.Cancel = True
     End Sub
 
     ' Smooth Form Closing (anti-Flickering)

@@ -49,7 +49,7 @@ Module GMode
 
     '== Declaration of Dll Imports ==
     <DllImport("kernel32.dll", SetLastError:=True, CharSet:=CharSet.Auto)> _
-    Private Function SetProcessWorkingSetSize(procHandle As IntPtr, min As Integer, max As Integer) As Boolean
+    Private Function SetProcessWorkingSetSize(procHandle As IntPtr, min As IntPtr, max As IntPtr) As Boolean
     End Function
 
 #End Region
@@ -178,10 +178,11 @@ Module GMode
                     ' Passing -1 for both sizes asks Windows to trim as many pages as it can
                     ' from the working set. p.Handle throws for processes this user cannot
                     ' open, and those processes are skipped.
-                    SetProcessWorkingSetSize(p.Handle, -1, -1)
+                    SetProcessWorkingSetSize(p.Handle, New IntPtr(-1), New IntPtr(-1))
                 Catch ex As Exception
 
                 End Try
+                p.Dispose()
             Next
         End If
 
@@ -305,13 +306,20 @@ Module GMode
 
             ' A service that is still starting is stopped as well.
             If SrvcCntrl.Status = ServiceControllerStatus.Running OrElse SrvcCntrl.Status = ServiceControllerStatus.StartPending Then
+                ' Stop also stops the services that depend on this one, so those not stopped yet
+                ' are recorded with 1 after it and Set_GamingOff starts them again.
+                Dim Dependents As String = ""
                 Try
+                    For Each Dependent As ServiceController In SrvcCntrl.DependentServices
+                        If Dependent.Status <> ServiceControllerStatus.Stopped Then Dependents &= Dependent.ServiceName & "1!"
+                    Next
                     SrvcCntrl.Stop()
-                    ' The wait is only one second. If the service is still stopping after
-                    ' that, the timeout is caught and it is recorded with 0, so Set_GamingOff
-                    ' will not restart it.
+                    ' The wait is only one second. A service still stopping after that has been
+                    ' sent Stop all the same, so it is recorded with 1 too.
                     SrvcCntrl.WaitForStatus(ServiceControllerStatus.Stopped, TimeSpan.FromSeconds(1))
-                    Return SrvcName & "1!"
+                    Return SrvcName & "1!" & Dependents
+                Catch ex As System.ServiceProcess.TimeoutException
+                    Return SrvcName & "1!" & Dependents
                 Catch ex As Exception
                     Return SrvcName & "0!"
                 End Try

@@ -20,7 +20,8 @@ Namespace ServiceControllerEx
         End Sub
 
         ''' <summary>"Automatic", "Manual" or "Disabled" (Start 2, 3, 4; any other Start reads as "Manual").
-        ''' Using it on a name that is no service throws InvalidOperationException.</summary>
+        ''' Using it on a name that is no service throws InvalidOperationException, and so does setting it
+        ''' on a service whose DWord "StandInLocked" is not 0 (one the user lacks the rights to change).</summary>
         Public Property StartupType As String
             Get
                 SyncLock GetType(ServiceController)
@@ -42,6 +43,9 @@ Namespace ServiceControllerEx
                 End Select
                 SyncLock GetType(ServiceController)
                     CheckService()
+                    If CInt(Registry.GetValue(ServicesKey & ServiceName, "StandInLocked", 0)) <> 0 Then
+                        Throw New InvalidOperationException("Cannot change the startup of service " & ServiceName & " on computer '.': access is denied.")
+                    End If
                     Registry.SetValue(ServicesKey & ServiceName, "Start", start, RegistryValueKind.DWord)
                 End SyncLock
             End Set

@@ -122,7 +122,11 @@ Public Class GamingModeTests
                 SetStatus("TabletInputService", ServiceControllerStatus.StartPending)
                 AddService("LanmanServer", 2)
                 AddService("WSearch", 2)
+                ' Stopping TermService stops UmRdpService, which depends on it, before UmRdpService's turn.
+                AddService("TermService", 2)
+                AddService("UmRdpService", 2, "TermService")
                 Settings.GMNetwork = True
+                Settings.GMOther = True
                 Settings.GMWinSearch = False
                 Set_GamingOn()
                 Dim Lines As String() = File.ReadAllLines(Common.GMFile)
@@ -137,6 +141,7 @@ Public Class GamingModeTests
                 Assert.Equal(ServiceControllerStatus.Running, Status("Spooler"))
                 Assert.Equal(ServiceControllerStatus.Running, Status("TabletInputService"))
                 Assert.Equal(ServiceControllerStatus.Running, Status("LanmanServer"))
+                Assert.Equal(ServiceControllerStatus.Running, Status("UmRdpService"))
                 Assert.Equal(ServiceControllerStatus.Stopped, Status("stisvc"))
                 Assert.False(File.Exists(Common.GMFile))
             End Sub)

@@ -110,11 +110,15 @@ Public Class ManualTuneUpTests
                 AddService("Themes", 3)
                 AddService("UxSms", 2)
                 AddService("Spooler", 4)
+                ' A service whose startup can not be changed is passed over; those after it are still set.
+                AddService("ehstart", 4)
+                Registry.SetValue("HKEY_LOCAL_MACHINE\" & ServicesKey & "\ehstart", "StandInLocked", 1)
                 SetStatus("Themes", ServiceControllerStatus.Stopped)
                 SetStatus("UxSms", ServiceControllerStatus.Running)
                 Dim Manual As FrmManual = OpenManual()
                 Manual.CboThemes.SelectedIndex = 0
                 Manual.CboWinAero.SelectedIndex = 2
+                Manual.CboMediaCntr.SelectedIndex = 1
                 Manual.CboPrinter.SelectedIndex = 1
                 Dim NoteShown As Boolean
                 AddHandler Forms.FrmSnapshotNote.Shown, Sub() NoteShown = True
@@ -122,13 +126,13 @@ Public Class ManualTuneUpTests
                     Manual.BtnOptimize.PerformClick()
                     Assert.Equal({"Manual Services TuneUp completed."}, Driver.Progress)
                 End Using
-                Assert.Equal({2, 4, 3}, {Startup("Themes"), Startup("UxSms"), Startup("Spooler")})
+                Assert.Equal({2, 4, 3, 4}, {Startup("Themes"), Startup("UxSms"), Startup("Spooler"), Startup("ehstart")})
                 Assert.Equal(ServiceControllerStatus.Running, Status("Themes"))
                 Assert.Equal(ServiceControllerStatus.Stopped, Status("UxSms"))
                 ' The backup keeps the services as they were.
                 Dim Backup As String() = File.ReadAllLines(Assert.Single(Directory.GetFiles(Common.SnapshotsDir, "*.wss")))
                 Assert.Equal("Automatic Services Backup!", Backup(1))
-                Assert.Equal({"Spooler3!", "Themes2!", "UxSms1!"}, Backup.Skip(3))
+                Assert.Equal({"ehstart3!", "Spooler3!", "Themes2!", "UxSms1!"}, Backup.Skip(3))
                 Assert.True(NoteShown)
                 CloseMain(Forms.FrmMain)
             End Sub)

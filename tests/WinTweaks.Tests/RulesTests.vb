@@ -78,6 +78,9 @@ Public Class RulesTests
         Assert.Equal({Dates(0), Dates(2), Dates(1)}, Order(SortOrder.Descending, Dates))
         Assert.Equal({"9", "10", "100"}, Order(SortOrder.Ascending, "100", "9", "10"))
         Assert.Equal({"100", "10", "9"}, Order(SortOrder.Descending, "9", "100", "10"))
+        ' Fractions keep their order, and numbers past the Integer range sort too.
+        Assert.Equal({"1.2", "1.4", "3000000000"}, Order(SortOrder.Ascending, "3000000000", "1.4", "1.2"))
+        Assert.Equal({"3000000000", "1.4", "1.2"}, Order(SortOrder.Descending, "1.2", "3000000000", "1.4"))
         ' Text, and cells of different kinds, compare as text.
         Assert.Equal({"10", "apple", "Pear"}, Order(SortOrder.Ascending, "Pear", "10", "apple"))
         Assert.Equal({"Pear", "apple", "10"}, Order(SortOrder.Descending, "apple", "Pear", "10"))

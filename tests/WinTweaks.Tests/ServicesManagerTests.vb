@@ -152,6 +152,37 @@ Public Class ServicesManagerTests
             End Sub)
     End Sub
 
+    ' While a restart waits, the user picks another row, and then reloads the list with a row gone: the restart keeps
+    ' to its own service and row, and the row now selected keeps its state and actions.
+    <Fact>
+    Sub Restart_KeepsToItsServiceWhileTheUserGoesOn()
+        Run(Sub()
+                AddService("Alpha", 2)
+                AddService("Bravo", 2)
+                AddService("Charlie", 3)
+                InManager(Sub(Mngr, Driver)
+                              Dim Item As ListViewItem = SelectRow(Mngr, "Alpha")
+                              Mngr.ItmRestart.PerformClick()
+                              WaitFor(Function() Status("Alpha") = ServiceControllerStatus.Stopped)
+                              SelectRow(Mngr, "Charlie")
+                              WaitFor(Function() Item.SubItems(2).Text <> "Restarting")
+                              Assert.Equal({ServiceControllerStatus.Running, ServiceControllerStatus.Stopped}, {Status("Alpha"), Status("Charlie")})
+                              AssertState(Mngr, Row(Mngr, "Charlie"), "Stopped", "BtnStart ItmStart")
+                              Item = SelectRow(Mngr, "Bravo")
+                              Mngr.ItmRestart.PerformClick()
+                              WaitFor(Function() Status("Bravo") = ServiceControllerStatus.Stopped)
+                              Registry.LocalMachine.DeleteSubKeyTree(ServicesKey & "\Alpha")
+                              Mngr.ItmRefresh.PerformClick()
+                              Assert.Same(Row(Mngr, "Charlie"), Mngr.LstServices.SelectedItems(0))
+                              WaitFor(Function() Item.SubItems(2).Text = "Running")
+                              AssertState(Mngr, Row(Mngr, "Charlie"), "Stopped", "BtnStart ItmStart")
+                              ' Windows' list raises the selection change with nothing selected when it is cleared.
+                              Mngr.LstServices.Items.Clear()
+                              Assert.Null(Record.Exception(Sub() UserEvent(Mngr.LstServices, "SelectedIndexChanged", EventArgs.Empty)))
+                          End Sub)
+            End Sub)
+    End Sub
+
     ' A start that fails (the service is Disabled) shows the state the service stayed in.
     <Fact>
     Sub Start_OfDisabledService_ShowsItStopped()
