@@ -34,6 +34,9 @@ Module TestHost
         Settings.WaitInterval = 0
         Settings.AutoUpdate = False
         If UIThread Is Nothing Then
+            ' Mono writes registry changes to its files from timers 3 seconds after each change. Unloading the tests'
+            ' domain while those timers run can hang the runner, so the last ones are let run first.
+            AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() Thread.Sleep(4000)
             UIThread = New Thread(Sub()
                                       SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext)
                                       For Each Item As Action In Work.GetConsumingEnumerable()
