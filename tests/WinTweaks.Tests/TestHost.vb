@@ -28,7 +28,21 @@ Module TestHost
             Environment.SetEnvironmentVariable("PATH", AppDomain.CurrentDomain.BaseDirectory & Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
         End If
         Registry.LocalMachine.DeleteSubKeyTree(ServicesKey, False)
-        Registry.CurrentUser.DeleteSubKeyTree("Software\MeltaBex", False)
+        ' Mono keeps the keys that Registry.GetValue leaves open past their deletion, with whether they were volatile
+        ' (as Gaming Mode's is), and then refuses ordinary keys under them; DeleteSubKeyTree trips over them too. So
+        ' the program's user keys are written out, let go, and their folders removed.
+        Dim Handler As Type = GetType(Registry).Assembly.GetType("Microsoft.Win32.KeyHandler")
+        SyncLock Handler
+            Dim Cached As Hashtable = CType(Handler.GetField("dir_to_handler", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), Hashtable)
+            For Each KeyDir As String In Cached.Keys.Cast(Of String).Where(Function(D) D.ToLower.Contains("meltabex")).ToList
+                Handler.GetMethod("Flush").Invoke(Cached(KeyDir), Nothing)
+                Handler.GetMethod("Drop", {GetType(String)}).Invoke(Nothing, {KeyDir})
+            Next
+        End SyncLock
+        For Each KeyDir As String In {"CurrentUser/software/meltabex", "volatile-keys"}
+            KeyDir = Path.Combine(Environment.GetEnvironmentVariable("HOME"), ".mono/registry", KeyDir)
+            If Directory.Exists(KeyDir) Then Directory.Delete(KeyDir, True)
+        Next
         If Directory.Exists(Common.RootDir) Then Directory.Delete(Common.RootDir, True)
         Settings.Reset()
         Settings.WaitInterval = 0
