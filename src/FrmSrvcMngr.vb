@@ -507,7 +507,7 @@ Public Class FrmSrvcMngr
         Catch ex As Exception
             CurSrv.SubItems(2).Text = SrvcCntrl.Status.ToString
         End Try
-        ' Close releases the handle. The next user sets ServiceName again before any call.
+        ' Close releases the handle. This controller is the worker's own.
         SrvcCntrl.Close()
     End Sub
     'Thread to stop a running service
