@@ -660,7 +660,7 @@ Partial Class FrmMain
         'BtnColStatus
         '
         Me.BtnColStatus.Style = CType(12, ComponentFactory.Krypton.Toolkit.PaletteButtonStyle)
-        Me.BtnColStatus.Type = CType(21, ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle)
+        Me.BtnColStatus.Type = ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.RibbonMinimize
         Me.BtnColStatus.UniqueName = ""
         '
         'TrkDrvUsg
@@ -759,7 +759,7 @@ Partial Class FrmMain
         'BtnColSettings
         '
         Me.BtnColSettings.Style = CType(12, ComponentFactory.Krypton.Toolkit.PaletteButtonStyle)
-        Me.BtnColSettings.Type = CType(21, ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle)
+        Me.BtnColSettings.Type = ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.RibbonMinimize
         Me.BtnColSettings.UniqueName = ""
         '
         'LblStatus_AutoUpdate
@@ -1010,7 +1010,7 @@ Partial Class FrmMain
         'BtnColTips
         '
         Me.BtnColTips.Style = CType(12, ComponentFactory.Krypton.Toolkit.PaletteButtonStyle)
-        Me.BtnColTips.Type = CType(21, ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle)
+        Me.BtnColTips.Type = ComponentFactory.Krypton.Toolkit.PaletteButtonSpecStyle.RibbonMinimize
         Me.BtnColTips.UniqueName = ""
         '
         'PicTip

@@ -127,15 +127,15 @@ Public Class FrmUsrProfile
         ' Both sizes are measured from that box once, after layout, and every box then shares
         ' them. For example, a 150-high box with a 120-high panel gives PanelHeight 120 and
         ' HeaderHeight 30.
-        If (BtnColHardware.Type = 21) Then
+        If BtnColHardware.Type = PaletteButtonSpecStyle.RibbonMinimize Then
             ' Calculations for Animation
             PanelHeight = BoxHardware.Panel.Height
             HeaderHeight = BoxHardware.Size.Height - PanelHeight
-        ElseIf (BtnColSecurity.Type = 21) Then
+        ElseIf BtnColSecurity.Type = PaletteButtonSpecStyle.RibbonMinimize Then
             ' Calculations for Animation
             PanelHeight = BoxSecurity.Panel.Height
             HeaderHeight = BoxSecurity.Size.Height - PanelHeight
-        ElseIf (BtnColNetwork.Type = 21) Then
+        ElseIf BtnColNetwork.Type = PaletteButtonSpecStyle.RibbonMinimize Then
             ' Calculations for Animation
             PanelHeight = BoxNetwork.Panel.Height
             HeaderHeight = BoxNetwork.Size.Height - PanelHeight
@@ -341,7 +341,7 @@ Public Class FrmUsrProfile
         ' Closing the open box does not leave all boxes closed. The next box in the order
         ' Hardware, Security, Network, Functions, Hardware is opened instead, so exactly one box
         ' is open at all times.
-        If (BtnColHardware.Type = 21) Then ' It is 21 if this box is the open one
+        If BtnColHardware.Type = PaletteButtonSpecStyle.RibbonMinimize Then
             ' Collapse box
             BoxHardware.Size = New Size(BoxHardware.Size.Width, HeaderHeight)
             ' Anchor next box
@@ -371,7 +371,7 @@ Public Class FrmUsrProfile
 
     ' Security Button Click
     Private Sub BtnColSecurity_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnColSecurity.Click, BoxSecurity.Click
-        If (BtnColSecurity.Type = 21) Then ' 21 means that this box is open, when box is closed it is 22
+        If BtnColSecurity.Type = PaletteButtonSpecStyle.RibbonMinimize Then
             ' Collapse the box that was opened
             BoxSecurity.Size = New Size(BoxSecurity.Size.Width, HeaderHeight)
             ' Expand or Extend
@@ -398,7 +398,7 @@ Public Class FrmUsrProfile
 
     ' Network Button Click
     Private Sub BtnColNetwork_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnColNetwork.Click, BoxNetwork.Click
-        If (BtnColNetwork.Type = 21) Then ' 21 means that this box is open, when box is closed it is 22
+        If BtnColNetwork.Type = PaletteButtonSpecStyle.RibbonMinimize Then
             ' Collapse the box that was opened
             BoxNetwork.Size = New Size(BoxNetwork.Size.Width, HeaderHeight)
             ' Expand or Extend
@@ -425,7 +425,7 @@ Public Class FrmUsrProfile
 
     ' Functions Button Click
     Private Sub BtnColFunctions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnColFunctions.Click, BoxFunctions.Click
-        If (BtnColFunctions.Type = 21) Then ' 21 means that this box is open, when closed it is 22
+        If BtnColFunctions.Type = PaletteButtonSpecStyle.RibbonMinimize Then
             ' Close the box that was open 
             BoxFunctions.Size = New Size(BoxFunctions.Size.Width, HeaderHeight)
             ' Open or Expand this box
