@@ -279,9 +279,9 @@ Module GMode
     ''' <param name="Arguments">Parameters needed or passed onto command</param>
     Private Sub SendCommand(ByVal CommandStr As String, ByVal Arguments As String)
 
-        ' Style 0 hides the window. Shell returns without waiting, so the commands may still
-        ' be running when the caller continues.
-        Shell("cmd.exe /c " & CommandStr & " " & Arguments, 0)
+        ' Shell returns without waiting, so the commands may still be running when the caller
+        ' continues.
+        Shell("cmd.exe /c " & CommandStr & " " & Arguments, AppWinStyle.Hide)
 
     End Sub
 
