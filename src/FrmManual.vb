@@ -34,7 +34,7 @@ Public Class FrmManual
     Private Sub FrmManual_Load(sender As Object, e As EventArgs) _
     Handles MyBase.Load
         ' The search button is hidden only when there is no search engine and no answers search.
-        ' QueryNet 1 to 3 choose the engine, and any other value hides item 0 and leaves
+        ' QueryNet 1 to 3 choose the engine, and any other value hides ItmSearchEngine and leaves
         ' SearchEngine unset.
         If My.Settings.QueryNet = 0 AndAlso Not My.Settings.UseBlackViper Then
             BtnSearch.Visible = False
@@ -42,26 +42,24 @@ Public Class FrmManual
             BtnSearch.Visible = True
         End If
         If My.Settings.QueryNet = 1 Then
-            ' Items(0) is ItmSearchEngine and Items(1) is ItmBlackViper, following the AddRange
-            ' order in the designer.
-            MnuSearch.Items(0).Visible = True
-            MnuSearch.Items(0).Text = "Google Search"
+            ItmSearchEngine.Visible = True
+            ItmSearchEngine.Text = "Google Search"
             SearchEngine = "http://www.google.com/search?hl=en&q="
         ElseIf My.Settings.QueryNet = 2 Then
-            MnuSearch.Items(0).Visible = True
-            MnuSearch.Items(0).Text = "Yahoo! Search"
+            ItmSearchEngine.Visible = True
+            ItmSearchEngine.Text = "Yahoo! Search"
             SearchEngine = "http://search.yahoo.com/search?p="
         ElseIf My.Settings.QueryNet = 3 Then
-            MnuSearch.Items(0).Visible = True
-            MnuSearch.Items(0).Text = "Bing Search"
+            ItmSearchEngine.Visible = True
+            ItmSearchEngine.Text = "Bing Search"
             SearchEngine = "http://www.bing.com/search?q="
         Else
-            MnuSearch.Items(0).Visible = False
+            ItmSearchEngine.Visible = False
         End If
         If My.Settings.UseBlackViper Then
-            MnuSearch.Items(1).Visible = True
+            ItmBlackViper.Visible = True
         Else
-            MnuSearch.Items(1).Visible = False
+            ItmBlackViper.Visible = False
         End If
         If My.Settings.ShowSrvcInfo Then
             IsShowInfo = True
