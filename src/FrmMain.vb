@@ -138,8 +138,8 @@ Partial Public Class FrmMain
         LblTip.Width = (BoxTips.Size.Width - 90)
 
         Dim RNG As New Random
-        ' The upper bound is exclusive, so the start tip index is 0 to 7.
-        _TipIndex = RNG.Next(0, 8)
+        ' The upper bound is exclusive, so the start tip is any of the ProgramTips.
+        _TipIndex = RNG.Next(0, ProgramTips.Length)
 
         ' Interval is in milliseconds and must be at least 1, or the Timer throws.
         TmrTips.Interval = My.Settings.TipsInterval
