@@ -93,7 +93,7 @@ Public Class FrmProfiles
         ' MultiSelect is off, so this runs at most once. With no selection, the previous path is
         ' kept.
         For i = 0 To LstProfiles.SelectedItems.Count - 1
-            Me.SelectedProfile = Common.ProfilesDir & LstProfiles.Items(LstProfiles.SelectedItems.Item(i).Index).Text.Trim(" ") & ".wsp"
+            Me.SelectedProfile = Common.ProfilesDir & LstProfiles.SelectedItems.Item(i).Text.Trim(" ") & ".wsp"
         Next
 
     End Sub
@@ -354,7 +354,7 @@ Public Class FrmProfiles
             Me.LstProfiles.ContextMenuStrip = Nothing
         End Try
 
-        Me.LblProfilesNum.Text = "Services Profiles: " & CStr(Me.LstProfiles.Items.Count)
+        Me.LblProfilesNum.Text = "Services Profiles: " & Me.LstProfiles.Items.Count
 
     End Sub
 
