@@ -28,7 +28,7 @@ Module Common
         ' The name is random from 0 to 9999, so an older automatic backup can be replaced on a
         ' collision.
         FileName = "Snapshot_" & Rnd.Next(0, 10000).ToString & ".wss"
-        Dim FilePath As String = WinTweaks.Common.SnapshotsDir & FileName
+        Dim FilePath As String = SnapshotsDir & FileName
 
         If File.Exists(FilePath) Then
             ' Clearing the attributes lets a read-only file with the same random name be deleted.
@@ -37,20 +37,20 @@ Module Common
             File.Delete(FilePath)
         End If
 
-        WinTweaks.Common.Create_Snapshot(FileName, "Automatic Services Backup")
+        Create_Snapshot(FileName, "Automatic Services Backup")
 
     End Sub
 
     'Create user defined Snapshot file based on snapfile and snapdesc.
     Friend Sub Create_Snapshot(ByVal SnapshotFile As String, ByVal SnapshotDescription As String)
 
-        If Not Directory.Exists(WinTweaks.Common.SnapshotsDir) Then
-            Directory.CreateDirectory(WinTweaks.Common.SnapshotsDir)
+        If Not Directory.Exists(SnapshotsDir) Then
+            Directory.CreateDirectory(SnapshotsDir)
         End If
 
         ' Encoding.Default must match the encoding Apply_SrvcProfile reads with, or non-ASCII
         ' descriptions and names will not round-trip.
-        Dim SW As New StreamWriter(WinTweaks.Common.SnapshotsDir & SnapshotFile, False, Encoding.Default)
+        Dim SW As New StreamWriter(SnapshotsDir & SnapshotFile, False, Encoding.Default)
 
         Dim Services() As ServiceProcess.ServiceController
 
@@ -65,7 +65,7 @@ Module Common
             Services = ServiceProcess.ServiceController.GetServices()
 
             For Each Service As ServiceProcess.ServiceController In Services
-                .WriteLine(Service.ServiceName & WinTweaks.Common.Get_SrvcStatus(Service.ServiceName))
+                .WriteLine(Service.ServiceName & Get_SrvcStatus(Service.ServiceName))
             Next
 
             .Close()
@@ -80,9 +80,9 @@ Module Common
         ' Maps the registry Start value to a file code: 2 becomes 1, 3 becomes 2, 4 becomes 3.
         ' Anything else, including the 0 returned on read failure, becomes 4. Code 4 matches no
         ' branch when applied, so that service is left unchanged.
-        If WinTweaks.Common.Get_SrvcStartup(SrvcName) = 2 Then Return "1!" 'Automatic (Delayed Start and Full Automatic)
-        If WinTweaks.Common.Get_SrvcStartup(SrvcName) = 3 Then Return "2!" 'Manual
-        If WinTweaks.Common.Get_SrvcStartup(SrvcName) = 4 Then Return "3!" 'Disabled
+        If Get_SrvcStartup(SrvcName) = 2 Then Return "1!" 'Automatic (Delayed Start and Full Automatic)
+        If Get_SrvcStartup(SrvcName) = 3 Then Return "2!" 'Manual
+        If Get_SrvcStartup(SrvcName) = 4 Then Return "3!" 'Disabled
 
         Return "4!"
 
@@ -246,7 +246,7 @@ Module Common
             Dim Wanted As String = If(CInt(My.Settings.Item(Answer(0))) = 1, "Automatic", "Disabled")
             For i As Integer = 1 To Answer.Length - 1
                 ' A missing service reads 0, and a driver 0 or 1, so only 2 to 4 are listed.
-                Dim Startup As Byte = WinTweaks.Common.Get_SrvcStartup(Answer(i))
+                Dim Startup As Byte = Get_SrvcStartup(Answer(i))
                 If Startup >= 2 AndAlso Startup <= 4 Then
                     Rows.Add(New String() {Answer(i), FrmSrvcMngr.Get_StartupStr(Answer(i)), Wanted})
                 End If
@@ -279,12 +279,12 @@ Module Common
         ' FileType 0 means a backup (.wss in SnapshotsDir). Any other value means a profile (.wsp
         ' in ProfilesDir).
         If FileType = 0 Then
-            If Not Directory.Exists(WinTweaks.Common.SnapshotsDir) Then
-                Directory.CreateDirectory(WinTweaks.Common.SnapshotsDir)
+            If Not Directory.Exists(SnapshotsDir) Then
+                Directory.CreateDirectory(SnapshotsDir)
             End If
         Else
-            If Not Directory.Exists(WinTweaks.Common.ProfilesDir) Then
-                Directory.CreateDirectory(WinTweaks.Common.ProfilesDir)
+            If Not Directory.Exists(ProfilesDir) Then
+                Directory.CreateDirectory(ProfilesDir)
             End If
         End If
 
@@ -320,9 +320,9 @@ Module Common
 
         Dim FilePath As String = ""
         If FileType = 0 Then
-            FilePath = WinTweaks.Common.SnapshotsDir & FileName.Text & ".wss"
+            FilePath = SnapshotsDir & FileName.Text & ".wss"
         Else
-            FilePath = WinTweaks.Common.ProfilesDir & FileName.Text & ".wsp"
+            FilePath = ProfilesDir & FileName.Text & ".wsp"
         End If
 
         ' The directory was created above, so this check only reflects whether a file with that
