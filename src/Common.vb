@@ -125,7 +125,7 @@ Module Common
         'First check if the current service that wants to set, can be paused or not, even it may stop with an error, its ok to reach!
         Try
             SrvcCntrl.ServiceName = SrvcName
-            Dim IsPaused As Boolean = SrvcCntrl.CanPauseAndContinue
+            Dim IsAbleToPause As Boolean = SrvcCntrl.CanPauseAndContinue
         Catch ex As Exception
             SrvcCntrl.Close()
             Exit Sub
