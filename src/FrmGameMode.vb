@@ -74,7 +74,7 @@ Public Class FrmGameMode
         ' This triggers the main window's home link. It does not close this form itself.
         FrmMain.LnkHome.PerformClick()
     End Sub
-#Region "Testing"
+#Region "Windows Tools"
 
     Private Sub ItmDisplay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ItmDisplay.Click
         Try
