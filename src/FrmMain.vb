@@ -135,7 +135,7 @@ Partial Public Class FrmMain
         PnlTipsHeight = BoxTips.Panel.Height + 2
         If My.Settings.ColTips Then BtnColTips.PerformClick()
         ' The label stays 90 pixels narrower than the box, for example 400 gives 310.
-        LblTip.Width = (BoxTips.Size.Width - 90)
+        LblTip.Width = BoxTips.Size.Width - 90
 
         Dim RNG As New Random
         ' The upper bound is exclusive, so the start tip is any of the ProgramTips.
@@ -157,7 +157,7 @@ Partial Public Class FrmMain
         For Each Frm As Form In Me.MdiChildren
             Frm.Size = New Size(Me.Size.Width - ChildWidth, Me.Size.Height - ChildHeight)
         Next
-        LblTip.Width = (BoxTips.Size.Width - 90)
+        LblTip.Width = BoxTips.Size.Width - 90
     End Sub
 
     Private Sub FrmMain_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing

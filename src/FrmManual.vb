@@ -67,7 +67,7 @@ Public Class FrmManual
             IsShowInfo = False
             BoxInfo.Visible = False
             ' The hidden info box gives its height to the tabs: 400 plus 80 makes them 480 high.
-            TabMain.Size = New Size((TabMain.Size.Width), (TabMain.Size.Height + BoxInfo.Size.Height))
+            TabMain.Size = New Size(TabMain.Size.Width, TabMain.Size.Height + BoxInfo.Size.Height)
         End If
     End Sub
 

@@ -428,7 +428,7 @@ Public Class FrmSrvcMngr
         Dim RandomNum As New Random()
         ' The file name gets a random suffix from 0 to 9999, for example Services_List_4821.html.
         ' An existing file with that name is made writable and replaced.
-        Dim FilePath As String = (ReportsDir & "Services_List_" & RandomNum.Next(0, 10000).ToString & ".html")
+        Dim FilePath As String = ReportsDir & "Services_List_" & RandomNum.Next(0, 10000).ToString & ".html"
         If System.IO.File.Exists(FilePath) = True Then
             System.IO.File.SetAttributes(FilePath, IO.FileAttributes.Normal)
             System.IO.File.Delete(FilePath)

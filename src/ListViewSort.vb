@@ -34,7 +34,7 @@ Class ListViewSort
             If IsDate(Text1) AndAlso IsDate(Text2) Then
                 Return Date.Compare(CDate(Text1), CDate(Text2))
             ElseIf IsNumeric(Text1) AndAlso IsNumeric(Text2) Then
-                Return (CDbl(Text1).CompareTo(CDbl(Text2)))
+                Return CDbl(Text1).CompareTo(CDbl(Text2))
             Else
                 Return String.Compare(Text1, Text2)
             End If
@@ -43,7 +43,7 @@ Class ListViewSort
             If IsDate(Text1) AndAlso IsDate(Text2) Then
                 Return Date.Compare(CDate(Text2), CDate(Text1))
             ElseIf IsNumeric(Text1) AndAlso IsNumeric(Text2) Then
-                Return (CDbl(Text2).CompareTo(CDbl(Text1)))
+                Return CDbl(Text2).CompareTo(CDbl(Text1))
             Else
                 Return String.Compare(Text2, Text1)
             End If
