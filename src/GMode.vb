@@ -215,12 +215,12 @@ Module GMode
         Thread.Sleep(My.Settings.WaitInterval)
 
         'Set GameMode Registry Value
-        Dim k1 As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\MeltaBex\WinTweaks\GameMode", RegistryKeyPermissionCheck.ReadWriteSubTree, RegistryOptions.Volatile)
-        k1.OpenSubKey("Software\MeltaBex\WinTweaks\GameMode", True)
+        Dim GameModeKey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\MeltaBex\WinTweaks\GameMode", RegistryKeyPermissionCheck.ReadWriteSubTree, RegistryOptions.Volatile)
+        GameModeKey.OpenSubKey("Software\MeltaBex\WinTweaks\GameMode", True)
         ' The key was created volatile, so Windows drops it when the user hive unloads at
         ' logoff or restart. GMFile is an ordinary file and outlives it.
-        k1.SetValue("GameMode", 1, RegistryValueKind.DWord)
-        k1.Close()
+        GameModeKey.SetValue("GameMode", 1, RegistryValueKind.DWord)
+        GameModeKey.Close()
     End Sub
 
     ''' <summary>
@@ -262,13 +262,13 @@ Module GMode
         Thread.Sleep(My.Settings.WaitInterval)
 
         'Delete GameMode Registry key
-        Dim k2 As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\MeltaBex\WinTweaks", True)
+        Dim WinTweaksKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\MeltaBex\WinTweaks", True)
         ' This is Nothing when the WinTweaks key does not exist, and then there is nothing to
         ' clear.
-        If k2 IsNot Nothing Then
+        If WinTweaksKey IsNot Nothing Then
             ' Passing False means no error is raised when the value was already lost with the
             ' volatile key.
-            k2.DeleteSubKey("GameMode", False)
+            WinTweaksKey.DeleteSubKey("GameMode", False)
         End If
     End Sub
 
