@@ -160,7 +160,7 @@ Public Class FrmProfiles
                     Call Me.Get_ProfilePreview(ProfileVersion(i).Trim)
                 Next
                 FrmProfilesView.LstServices.EndUpdate()
-                FrmProfilesView.showdialog(me)
+                FrmProfilesView.ShowDialog(Me)
             Else
                 MessageBox.Show("The selected Services Profile is not compatible with" & vbCrLf & "this version of WinTweaks.", My.Application.Info.Description, MessageBoxButtons.OK, MessageBoxIcon.Stop, MessageBoxDefaultButton.Button1)
             End If
@@ -199,7 +199,7 @@ Public Class FrmProfiles
                     ' its OK button. The modal dialog also stops SelectedProfile from changing
                     ' while DoWork reads it.
                     BWProfiles.RunWorkerAsync()
-                    FrmProgress.showdialog(me)
+                    FrmProgress.ShowDialog(Me)
                 Else
                     MessageBox.Show("The selected Services Profile is not compatible with" & vbCrLf & "this version of WinTweaks.", My.Application.Info.Description, MessageBoxButtons.OK, MessageBoxIcon.Stop, MessageBoxDefaultButton.Button1)
                 End If
